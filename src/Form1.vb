@@ -75,7 +75,7 @@ Public Class Form1
         niz = TextBox1.Text.Split(",")
 
         Dim b As Integer, c As Integer, d As Integer
-        Dim brojGreska As Integer
+        Dim nizMax As Integer
         Dim sledeciNum As Integer
 
         'Test1 1,a provera da li su brojevi
@@ -110,9 +110,9 @@ Public Class Form1
         End Try
 
         'Ne valja uslov maxKom<=brojUniza i max<=minKom<=max
-        brojGreska = UBound(niz, 1)
-        ' brojGreska is the highest index, so the group size must be between 1 and brojGreska + 1.
-        If (d > brojGreska + 1) Or (d < 1) Then
+        nizMax = UBound(niz, 1)
+        ' nizMax is the highest index, so the group size must be between 1 and nizMax + 1.
+        If (d > nizMax + 1) Or (d < 1) Then
             MsgBox("Nepravilan uslov!")
             TextBox2.Focus()
             TextBox2.BackColor = Color.Red
@@ -122,10 +122,10 @@ Public Class Form1
         'Za kombinacije uzimamo posebni niz
 
         'U njega cemo ubacivati brojeve iz niza da bi pomicali pozicije u njemu
-        ReDim pomocniNiz(brojGreska)
+        ReDim pomocniNiz(nizMax)
 
         'Sa povrh do posljednjeg
-        For i = 0 To brojGreska
+        For i = 0 To nizMax
             pomocniNiz(i) = niz(i)
         Next i
         ReDim komb(d - 1)
