@@ -74,7 +74,7 @@ Public Class Form1
         End If
         niz = TextBox1.Text.Split(",")
 
-        Dim b As Integer, c As Integer, d As Integer
+        Dim b As Integer, c As Integer, maxKom As Integer
         Dim nizMax As Integer
         Dim sledeciNum As Integer
 
@@ -102,7 +102,7 @@ Public Class Form1
 
         'Trazimo vrijednost iz TextBox-a,maxKom=Broj koliko kombinacija
         Try
-            d = TextBox2.Text
+            maxKom = TextBox2.Text
         Catch ex As Exception
             MsgBox("Mora broj")
             TextBox2.Focus()
@@ -112,7 +112,7 @@ Public Class Form1
         'Ne valja uslov maxKom<=brojUniza i max<=minKom<=max
         nizMax = UBound(niz, 1)
         ' nizMax is the highest index, so the group size must be between 1 and nizMax + 1.
-        If (d > nizMax + 1) Or (d < 1) Then
+        If (maxKom > nizMax + 1) Or (maxKom < 1) Then
             MsgBox("Nepravilan uslov!")
             TextBox2.Focus()
             TextBox2.BackColor = Color.Red
@@ -128,25 +128,25 @@ Public Class Form1
         For i = 0 To nizMax
             pomocniNiz(i) = niz(i)
         Next i
-        ReDim komb(d - 1)
+        ReDim komb(maxKom - 1)
 
         'u komb prepisujem prvu kombinaciju iz pomocniNiz
         Dim j As Integer
-        ' The first d input values form the first combination.
-        For j = 0 To d - 1
+        ' The first maxKom input values form the first combination.
+        For j = 0 To maxKom - 1
             komb(j) = pomocniNiz(j)
         Next j
 
         Dim br As Integer
         'Sve dok imamo sledecu kombinaciju, radimo
         br = 0
-        ' The current combination is printed before asking for the next, so when d equals the
+        ' The current combination is printed before asking for the next, so when maxKom equals the
         ' count exactly one line appears.
         Do
-            For j = 0 To d - 1
+            For j = 0 To maxKom - 1
                 RichTextBox1.Text = RichTextBox1.Text & komb(j)
 
-                If j = d - 1 Then
+                If j = maxKom - 1 Then
                     RichTextBox1.Text = RichTextBox1.Text & vbCrLf
                 Else
                     RichTextBox1.Text = RichTextBox1.Text & "; "
