@@ -18,8 +18,6 @@ Public Class Form1
     ''' already the last one.
     ''' </summary>
     Public Function sledKombinacija(ByRef komb() As Integer, ByVal pomocniNiz() As Integer) As Integer
-        Dim indexPomocnogNiza As Double
-
         'max pozicija za upotrebu u pomocniNiz,pomocniNizMax>=kombMax
         Dim kombMax = UBound(komb, 1)
         Dim pomocniNizMax = UBound(pomocniNiz, 1)
@@ -42,12 +40,11 @@ Public Class Form1
         End While
 
         'U pomocniNizu pronalazimo trenutni clan niza na poziciji iz kombinacije
-        indexPomocnogNiza = komb(i)
         Dim index As Integer
         Dim j As Integer
         ' The numbers are distinct, so exactly one position matches.
         For j = 0 To pomocniNizMax
-            If pomocniNiz(j) = indexPomocnogNiza Then
+            If pomocniNiz(j) = komb(i) Then
                 index = j
             End If
         Next j
